@@ -1,0 +1,5 @@
+Partial Public Class DraOptCmd500
+    Inherits System.Windows.Forms.UserControl
+    Implements DraOptCmd500Method
+
+End Class

@@ -1,0 +1,5 @@
+Partial Public Class DraOptCmd500
+    Inherits UserControl
+
+
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class DraOptCmd500
+    Inherits System.Windows.Forms.UserControl
+
+End Class
