@@ -520,22 +520,22 @@ Partial Public Class DraOptCmd500
             ' are copied for every id. Ids 254, 255 and any id not listed get nothing more.
             Select Case id
                 Case 1
-                    .x1 = dv1
-                    .y1 = dv2
+                    .X12 = dv1
+                    .Y12 = dv2
                     .Height2 = dv3
                     .Tilt = dv4
                     .zrotate = dv5
                     .atrtype = iv1
                 Case 2
-                    .x1 = dv1
-                    .y1 = dv2
-                    .x2 = dv3
-                    .y2 = dv4
+                    .X12 = dv1
+                    .Y12 = dv2
+                    .X22 = dv3
+                    .Y22 = dv4
                     .Height2 = dv5
                     .Tilt = dv6
                 Case 3
-                    .x1 = dv1
-                    .y1 = dv2
+                    .X12 = dv1
+                    .Y12 = dv2
                     .Height2 = dv3
                     .Tilt = dv4
                     .Radius = dv5
@@ -548,8 +548,8 @@ Partial Public Class DraOptCmd500
                     .atrflag = iv5
                 ' Same slots as id 3, but no fill fields are copied.
                 Case 4
-                    .x1 = dv1
-                    .y1 = dv2
+                    .X12 = dv1
+                    .Y12 = dv2
                     .Height2 = dv3
                     .Tilt = dv4
                     .Radius = dv5
@@ -557,8 +557,8 @@ Partial Public Class DraOptCmd500
                     .edeg = dv7
                 ' Ids 5, 20 and 69 share one slot layout. A change here applies to all three.
                 Case 5, 20, 69
-                    .x1 = dv1
-                    .y1 = dv2
+                    .X12 = dv1
+                    .Y12 = dv2
                     .Height2 = dv3
                     .ts_haba = dv4
                     .ts_takasa = dv5
@@ -604,8 +604,8 @@ Partial Public Class DraOptCmd500
                     .atrid = iv1
                     .atrflag = iv2
                     .refno = iv3
-                    .x1 = dv1
-                    .y1 = dv2
+                    .X12 = dv1
+                    .Y12 = dv2
                     .z1 = dv3
                     .xscale = dv4
                     .yscale = dv5
@@ -615,8 +615,8 @@ Partial Public Class DraOptCmd500
                     .zscale = dv9
                     .Text = s
                 Case 7
-                    .x1 = dv1
-                    .y1 = dv2
+                    .X12 = dv1
+                    .Y12 = dv2
                     .xr = dv3
                     .yr = dv4
                     .Height2 = dv5
@@ -631,8 +631,8 @@ Partial Public Class DraOptCmd500
                     .atrflag = iv5
                 ' Same slots as id 7, but no fill fields are copied.
                 Case 8
-                    .x1 = dv1
-                    .y1 = dv2
+                    .X12 = dv1
+                    .Y12 = dv2
                     .xr = dv3
                     .yr = dv4
                     .Height2 = dv5
@@ -665,10 +665,10 @@ Partial Public Class DraOptCmd500
                     .refno = iv5
                     .tp = iv6
                 Case 19
-                    .x1 = dv1
-                    .y1 = dv2
-                    .x2 = dv3
-                    .y2 = dv4
+                    .X12 = dv1
+                    .Y12 = dv2
+                    .X22 = dv3
+                    .Y22 = dv4
                     .z1 = dv5
                     .z2 = dv6
                 Case 22
@@ -678,8 +678,8 @@ Partial Public Class DraOptCmd500
                     .atrflag = iv2
                     .atrlayer = iv3
                     .refno = iv4
-                    .x1 = dv1
-                    .y1 = dv2
+                    .X12 = dv1
+                    .Y12 = dv2
                     .z1 = dv3
                     .xscale = dv4
                     .yscale = dv5
@@ -709,8 +709,8 @@ Partial Public Class DraOptCmd500
                     .atrflag = iv2
                     .atrlayer = iv3
                     .refno = iv4
-                    .x1 = dv1
-                    .y1 = dv2
+                    .X12 = dv1
+                    .Y12 = dv2
                     .z1 = dv3
                     .xscale = dv4
                     .yscale = dv5
@@ -740,8 +740,8 @@ Partial Public Class DraOptCmd500
                     .refno = iv3
                     .tp = iv4
                     .maskrgb = iv5
-                    .x1 = dv1
-                    .y1 = dv2
+                    .X12 = dv1
+                    .Y12 = dv2
                     .z1 = dv3
                     .xscale = dv4
                     .yscale = dv5
@@ -776,13 +776,13 @@ Partial Public Class DraOptCmd500
                     .textpos = iv6
                     .refno = iv7
                     .style = iv8
-                    .x1 = dv1
-                    .y1 = dv2
+                    .X12 = dv1
+                    .Y12 = dv2
                 Case 32
-                    .x1 = dv1
-                    .y1 = dv2
-                    .x2 = dv3
-                    .y2 = dv4
+                    .X12 = dv1
+                    .Y12 = dv2
+                    .X22 = dv3
+                    .Y22 = dv4
                     .atrid = iv1
                 Case 48
                     .atrid = iv1
@@ -798,11 +798,11 @@ Partial Public Class DraOptCmd500
                     .atrtype = iv3
                     .refno = iv4
                     .Text = s
-                    .x1 = dv1
-                    .y1 = dv2
+                    .X12 = dv1
+                    .Y12 = dv2
                     .z1 = dv3
-                    .x2 = dv4
-                    .y2 = dv5
+                    .X22 = dv4
+                    .Y22 = dv5
                     .z2 = dv6
                     .cameraFocus = dv7
                     .cameraHead = dv8
@@ -819,11 +819,11 @@ Partial Public Class DraOptCmd500
                     .lightcolore = iv7
                     .lightcolors = iv8
                     .Text = s
-                    .x1 = dv1
-                    .y1 = dv2
+                    .X12 = dv1
+                    .Y12 = dv2
                     .z1 = dv3
-                    .x2 = dv4
-                    .y2 = dv5
+                    .X22 = dv4
+                    .Y22 = dv5
                     .z2 = dv6
                     .lighta = dv7
                     .lightb = dv8
@@ -839,23 +839,23 @@ Partial Public Class DraOptCmd500
                     .text = css
 
                 Case 65
-                    .x1 = dv1
-                    .y1 = dv2
-                    .x2 = dv3
-                    .y2 = dv4
+                    .X12 = dv1
+                    .Y12 = dv2
+                    .X22 = dv3
+                    .Y22 = dv4
                     .ext1 = dv5
                     .ext2 = dv6
 
                 Case 66
-                    .x1 = dv1
-                    .y1 = dv2
+                    .X12 = dv1
+                    .Y12 = dv2
                     .Radius = dv3
                     .sdeg = dv4
                     .edeg = dv5
 
                 Case 67
-                    .x1 = dv1
-                    .y1 = dv2
+                    .X12 = dv1
+                    .Y12 = dv2
                     .offset = dv3
                     .ext1 = dv4
                 Case 68
@@ -864,19 +864,19 @@ Partial Public Class DraOptCmd500
                     .s1arr2 = dv3
                     .s2arr2 = dv4
                 Case 70
-                    .x1 = dv1
-                    .y1 = dv2
-                    .x2 = dv3
-                    .y2 = dv4
+                    .X12 = dv1
+                    .Y12 = dv2
+                    .X22 = dv3
+                    .Y22 = dv4
                 Case 71
-                    .x1 = dv1
-                    .y1 = dv2
-                    .x2 = dv3
-                    .y2 = dv4
+                    .X12 = dv1
+                    .Y12 = dv2
+                    .X22 = dv3
+                    .Y22 = dv4
                     .zrotate = dv5
                 Case 72
-                    .x1 = dv1
-                    .y1 = dv2
+                    .X12 = dv1
+                    .Y12 = dv2
                     .xr = dv3
                     .yr = dv4
                     .zrotate = dv5

@@ -49,25 +49,25 @@ Partial Public Class DraOptCmd500
             ' Ids 254 and 255, and any id not listed, fill only the header fields above.
             Select Case id
                 Case 1
-                    d01 = .x1
-                    d02 = .y1
+                    d01 = .X12
+                    d02 = .Y12
                     d03 = .Height2
                     d04 = .Tilt
                     d05 = .zrotate
                     l01 = .atrtype
                 ' Unlike id 1, d03 here is x2, and Height2 and Tilt move to d05 and d06.
                 Case 2
-                    d01 = .x1
-                    d02 = .y1
-                    d03 = .x2
-                    d04 = .y2
+                    d01 = .X12
+                    d02 = .Y12
+                    d03 = .X22
+                    d04 = .Y22
                     d05 = .Height2
                     d06 = .Tilt
                 ' Ids 3 and 4 share the same d01..d07 layout. Only id 3 also fills the fill and
                 ' marker slots l01..l05.
                 Case 3
-                    d01 = .x1
-                    d02 = .y1
+                    d01 = .X12
+                    d02 = .Y12
                     d03 = .Height2
                     d04 = .Tilt
                     d05 = .Radius
@@ -79,8 +79,8 @@ Partial Public Class DraOptCmd500
                     l04 = .fillrgb
                     l05 = .atrflag
                 Case 4
-                    d01 = .x1
-                    d02 = .y1
+                    d01 = .X12
+                    d02 = .Y12
                     d03 = .Height2
                     d04 = .Tilt
                     d05 = .Radius
@@ -89,8 +89,8 @@ Partial Public Class DraOptCmd500
                 ' Ids 5, 20 and 69 share one text layout. It is the only case that uses d10..d14
                 ' and l11..l19.
                 Case 5, 20, 69
-                    d01 = .x1
-                    d02 = .y1
+                    d01 = .X12
+                    d02 = .Y12
                     d03 = .Height2
                     d04 = .ts_haba
                     d05 = .ts_takasa
@@ -133,8 +133,8 @@ Partial Public Class DraOptCmd500
                     l01 = .atrid
                     l02 = .atrflag
                     l03 = .refno
-                    d01 = .x1
-                    d02 = .y1
+                    d01 = .X12
+                    d02 = .Y12
                     d03 = .z1
                     d04 = .xscale
                     d05 = .yscale
@@ -144,8 +144,8 @@ Partial Public Class DraOptCmd500
                     d09 = .zscale
                     s01 = .text
                 Case 7
-                    d01 = .x1
-                    d02 = .y1
+                    d01 = .X12
+                    d02 = .Y12
                     d03 = .xr
                     d04 = .yr
                     d05 = .Height2
@@ -160,8 +160,8 @@ Partial Public Class DraOptCmd500
                     l05 = .atrflag
                 ' Same slot layout as id 7, without the fill slots l01..l05.
                 Case 8
-                    d01 = .x1
-                    d02 = .y1
+                    d01 = .X12
+                    d02 = .Y12
                     d03 = .xr
                     d04 = .yr
                     d05 = .Height2
@@ -194,10 +194,10 @@ Partial Public Class DraOptCmd500
                     l05 = .refno
                     l06 = .tp
                 Case 19
-                    d01 = .x1
-                    d02 = .y1
-                    d03 = .x2
-                    d04 = .y2
+                    d01 = .X12
+                    d02 = .Y12
+                    d03 = .X22
+                    d04 = .Y22
                     d05 = .z1
                     d06 = .z2
                 ' For this id, only the header fields and nHole are copied.
@@ -210,8 +210,8 @@ Partial Public Class DraOptCmd500
                     l02 = .atrflag
                     l03 = .atrlayer
                     l04 = .refno
-                    d01 = .x1
-                    d02 = .y1
+                    d01 = .X12
+                    d02 = .Y12
                     d03 = .z1
                     d04 = .xscale
                     d05 = .yscale
@@ -237,8 +237,8 @@ Partial Public Class DraOptCmd500
                     l02 = .atrflag
                     l03 = .atrlayer
                     l04 = .refno
-                    d01 = .x1
-                    d02 = .y1
+                    d01 = .X12
+                    d02 = .Y12
                     d03 = .z1
                     d04 = .xscale
                     d05 = .yscale
@@ -265,8 +265,8 @@ Partial Public Class DraOptCmd500
                     l03 = .refno
                     l04 = .tp
                     l05 = .maskrgb
-                    d01 = .x1
-                    d02 = .y1
+                    d01 = .X12
+                    d02 = .Y12
                     d03 = .z1
                     d04 = .xscale
                     d05 = .yscale
@@ -299,13 +299,13 @@ Partial Public Class DraOptCmd500
                     l06 = .textpos
                     l07 = .refno
                     l08 = .style
-                    d01 = .x1
-                    d02 = .y1
+                    d01 = .X12
+                    d02 = .Y12
                 Case 32
-                    d01 = .x1
-                    d02 = .y1
-                    d03 = .x2
-                    d04 = .y2
+                    d01 = .X12
+                    d02 = .Y12
+                    d03 = .X22
+                    d04 = .Y22
                     l01 = .atrid
                 Case 48
                     l01 = .atrid
@@ -320,11 +320,11 @@ Partial Public Class DraOptCmd500
                     l03 = .atrtype
                     l04 = .refno
                     s01 = .text
-                    d01 = .x1
-                    d02 = .y1
+                    d01 = .X12
+                    d02 = .Y12
                     d03 = .z1
-                    d04 = .x2
-                    d05 = .y2
+                    d04 = .X22
+                    d05 = .Y22
                     d06 = .z2
                     d07 = .cameraFocus
                     d08 = .cameraHead
@@ -340,11 +340,11 @@ Partial Public Class DraOptCmd500
                     l07 = .lightcolore
                     l08 = .lightcolors
                     s01 = .text
-                    d01 = .x1
-                    d02 = .y1
+                    d01 = .X12
+                    d02 = .Y12
                     d03 = .z1
-                    d04 = .x2
-                    d05 = .y2
+                    d04 = .X22
+                    d05 = .Y22
                     d06 = .z2
                     d07 = .lighta
                     d08 = .lightb
@@ -359,21 +359,21 @@ Partial Public Class DraOptCmd500
                     s01 = .owner
                     s02 = .text
                 Case 65
-                    d01 = .x1
-                    d02 = .y1
-                    d03 = .x2
-                    d04 = .y2
+                    d01 = .X12
+                    d02 = .Y12
+                    d03 = .X22
+                    d04 = .Y22
                     d05 = .ext1
                     d06 = .ext2
                 Case 66
-                    d01 = .x1
-                    d02 = .y1
+                    d01 = .X12
+                    d02 = .Y12
                     d03 = .Radius
                     d04 = .sdeg
                     d05 = .edeg
                 Case 67
-                    d01 = .x1
-                    d02 = .y1
+                    d01 = .X12
+                    d02 = .Y12
                     d03 = .offset
                     d04 = .ext1
                 Case 68
@@ -382,19 +382,19 @@ Partial Public Class DraOptCmd500
                     d03 = .s1arr2
                     d04 = .s2arr2
                 Case 70
-                    d01 = .x1
-                    d02 = .y1
-                    d03 = .x2
-                    d04 = .y2
+                    d01 = .X12
+                    d02 = .Y12
+                    d03 = .X22
+                    d04 = .Y22
                 Case 71
-                    d01 = .x1
-                    d02 = .y1
-                    d03 = .x2
-                    d04 = .y2
+                    d01 = .X12
+                    d02 = .Y12
+                    d03 = .X22
+                    d04 = .Y22
                     d05 = .zrotate
                 Case 72
-                    d01 = .x1
-                    d02 = .y1
+                    d01 = .X12
+                    d02 = .Y12
                     d03 = .xr
                     d04 = .yr
                     d05 = .zrotate

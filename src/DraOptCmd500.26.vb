@@ -62,7 +62,7 @@ Partial Public Class DraOptCmd500
 		' any code with no case.
 		If Getset_Renamed Then
 			DraOptModule.MpzCurrent.Id = dataId
-			DraOptModule.MpzCurrent.Flags = flag
+			DraOptModule.MpzCurrent.flag = flag
 			DraOptModule.MpzCurrent.layer = layer
 			DraOptModule.MpzCurrent.color = lcolor
 			DraOptModule.MpzCurrent.ltype = ltype
@@ -70,12 +70,12 @@ Partial Public Class DraOptCmd500
 			DraOptModule.MpzCurrent.Page = pageNo
 			DraOptModule.MpzCurrent.ndata = ndata
 			DraOptModule.MpzCurrent.Group = Group
-			DraOptModule.MpzCurrent.UndoFlag = undo
+			DraOptModule.MpzCurrent.undo = undo
 			DraOptModule.MpzCurrent.dimension = dimension
 		Else
 			' In get mode the type comes from the record's Id, and it picks the case below.
 			dataId = DraOptModule.MpzCurrent.Id
-			flag = DraOptModule.MpzCurrent.Flags
+			flag = DraOptModule.MpzCurrent.flag
 			layer = DraOptModule.MpzCurrent.layer
 			lcolor = DraOptModule.MpzCurrent.color
 			ltype = DraOptModule.MpzCurrent.ltype
@@ -83,7 +83,7 @@ Partial Public Class DraOptCmd500
 			pageNo = DraOptModule.MpzCurrent.Page
 			ndata = DraOptModule.MpzCurrent.ndata
 			Group = DraOptModule.MpzCurrent.Group
-			undo = DraOptModule.MpzCurrent.UndoFlag
+			undo = DraOptModule.MpzCurrent.undo
 			dimension = DraOptModule.MpzCurrent.dimension
 		End If
 		
@@ -94,7 +94,7 @@ Partial Public Class DraOptCmd500
 					DraOptModule.MpzCurrent.X12 = x1
 					DraOptModule.MpzCurrent.Y12 = y1
 					DraOptModule.MpzCurrent.Height2 = h
-					DraOptModule.MpzCurrent.Thickness2 = T
+					DraOptModule.MpzCurrent.Tilt = T
 					DraOptModule.MpzCurrent.zrotate = zrotate
 					' For circles, atrtype goes to the record's atrtype field. In arcs it goes to
 					' fillcolor, and in most other types to atrid.
@@ -103,7 +103,7 @@ Partial Public Class DraOptCmd500
 					x1 = DraOptModule.MpzCurrent.X12
 					y1 = DraOptModule.MpzCurrent.Y12
 					h = DraOptModule.MpzCurrent.Height2
-					T = DraOptModule.MpzCurrent.Thickness2
+					T = DraOptModule.MpzCurrent.Tilt
 					zrotate = DraOptModule.MpzCurrent.zrotate
 					atrtype = DraOptModule.MpzCurrent.atrtype
 				End If
@@ -116,21 +116,21 @@ Partial Public Class DraOptCmd500
 					DraOptModule.MpzCurrent.X22 = h
 					DraOptModule.MpzCurrent.Y22 = T
 					DraOptModule.MpzCurrent.Height2 = zrotate
-					DraOptModule.MpzCurrent.Thickness2 = sdeg
+					DraOptModule.MpzCurrent.Tilt = sdeg
 				Else
 					x1 = DraOptModule.MpzCurrent.X12
 					y1 = DraOptModule.MpzCurrent.Y12
 					h = DraOptModule.MpzCurrent.X22
 					T = DraOptModule.MpzCurrent.Y22
 					zrotate = DraOptModule.MpzCurrent.Height2
-					sdeg = DraOptModule.MpzCurrent.Thickness2
+					sdeg = DraOptModule.MpzCurrent.Tilt
 				End If
 			Case 3 ' ●弧データセット(4)
 				If Getset_Renamed Then
 					DraOptModule.MpzCurrent.X12 = x1
 					DraOptModule.MpzCurrent.Y12 = y1
 					DraOptModule.MpzCurrent.Height2 = h
-					DraOptModule.MpzCurrent.Thickness2 = T
+					DraOptModule.MpzCurrent.Tilt = T
 					' The zrotate slot carries the radius for arcs. Type 66 puts the radius in h
 					' instead.
 					DraOptModule.MpzCurrent.Radius = zrotate
@@ -145,7 +145,7 @@ Partial Public Class DraOptCmd500
 					x1 = DraOptModule.MpzCurrent.X12
 					y1 = DraOptModule.MpzCurrent.Y12
 					h = DraOptModule.MpzCurrent.Height2
-					T = DraOptModule.MpzCurrent.Thickness2
+					T = DraOptModule.MpzCurrent.Tilt
 					zrotate = DraOptModule.MpzCurrent.Radius
 					sdeg = DraOptModule.MpzCurrent.sdeg
 					edeg = DraOptModule.MpzCurrent.edeg
@@ -162,7 +162,7 @@ Partial Public Class DraOptCmd500
 					DraOptModule.MpzCurrent.X12 = x1
 					DraOptModule.MpzCurrent.Y12 = y1
 					DraOptModule.MpzCurrent.Height2 = h
-					DraOptModule.MpzCurrent.Thickness2 = T
+					DraOptModule.MpzCurrent.Tilt = T
 					DraOptModule.MpzCurrent.Radius = zrotate
 					DraOptModule.MpzCurrent.sdeg = sdeg
 					DraOptModule.MpzCurrent.edeg = edeg
@@ -170,7 +170,7 @@ Partial Public Class DraOptCmd500
 					x1 = DraOptModule.MpzCurrent.X12
 					y1 = DraOptModule.MpzCurrent.Y12
 					h = DraOptModule.MpzCurrent.Height2
-					T = DraOptModule.MpzCurrent.Thickness2
+					T = DraOptModule.MpzCurrent.Tilt
 					zrotate = DraOptModule.MpzCurrent.Radius
 					sdeg = DraOptModule.MpzCurrent.sdeg
 					edeg = DraOptModule.MpzCurrent.edeg
@@ -183,7 +183,7 @@ Partial Public Class DraOptCmd500
 					DraOptModule.MpzCurrent.Height2 = h
 					DraOptModule.MpzCurrent.ts_haba = T
 					DraOptModule.MpzCurrent.ts_takasa = zrotate
-					DraOptModule.MpzCurrent.CharSpacing = sdeg
+					DraOptModule.MpzCurrent.ts_kankaku = sdeg
 					DraOptModule.MpzCurrent.ts_pitch = edeg
 					DraOptModule.MpzCurrent.cx1 = x2
 					DraOptModule.MpzCurrent.cy1 = y2
@@ -217,14 +217,14 @@ Partial Public Class DraOptCmd500
 					getLongByte(selmode, work1, ans, DraOptModule.MpzCurrent.ts_dgsymbol, DraOptModule.MpzCurrent.ts_decsymbol)
 					getLongByte(fogfar, DraOptModule.MpzCurrent.ts_nodg, DraOptModule.MpzCurrent.ts_nodec, work1, ans)
 					DraOptModule.MpzCurrent.ts_Fontname = ts_Fontname
-					DraOptModule.MpzCurrent.Text2 = mtext
+					DraOptModule.MpzCurrent.text = mtext
 				Else
 					x1 = DraOptModule.MpzCurrent.X12
 					y1 = DraOptModule.MpzCurrent.Y12
 					h = DraOptModule.MpzCurrent.Height2
 					T = DraOptModule.MpzCurrent.ts_haba
 					zrotate = DraOptModule.MpzCurrent.ts_takasa
-					sdeg = DraOptModule.MpzCurrent.CharSpacing
+					sdeg = DraOptModule.MpzCurrent.ts_kankaku
 					edeg = DraOptModule.MpzCurrent.ts_pitch
 					x2 = DraOptModule.MpzCurrent.cx1
 					y2 = DraOptModule.MpzCurrent.cy1
@@ -249,7 +249,7 @@ Partial Public Class DraOptCmd500
 					selmode = makeByteLong(0, 0, DraOptModule.MpzCurrent.ts_dgsymbol, DraOptModule.MpzCurrent.ts_decsymbol)
 					fogfar = makeByteLong(DraOptModule.MpzCurrent.ts_nodg, DraOptModule.MpzCurrent.ts_nodec, 0, 0)
 					ts_Fontname = DraOptModule.MpzCurrent.ts_Fontname
-					mtext = DraOptModule.MpzCurrent.Text2
+					mtext = DraOptModule.MpzCurrent.text
 				End If
 				
 			Case 6 ' ●面データセット（旧タイプ)(3)
@@ -269,7 +269,7 @@ Partial Public Class DraOptCmd500
 					' For this type Text2 travels in ts_Fontname, not mtext. Types 23, 24, 25, 48,
 					' 49, 50 and 78 do the same, while the text types and type 51 use mtext for
 					' Text2.
-					DraOptModule.MpzCurrent.Text2 = ts_Fontname
+					DraOptModule.MpzCurrent.text = ts_Fontname
 				Else
 					atrtype = DraOptModule.MpzCurrent.atrid
 					paintmarker = DraOptModule.MpzCurrent.atrflag
@@ -283,7 +283,7 @@ Partial Public Class DraOptCmd500
 					edeg = DraOptModule.MpzCurrent.xrotate
 					x2 = DraOptModule.MpzCurrent.yrotate
 					y2 = DraOptModule.MpzCurrent.zscale
-					ts_Fontname = DraOptModule.MpzCurrent.Text2
+					ts_Fontname = DraOptModule.MpzCurrent.text
 				End If
 			' Here h and T carry xr and yr, which moves height, thickness, rotation and the two
 			' angles one slot later than in type 3.
@@ -294,7 +294,7 @@ Partial Public Class DraOptCmd500
 					DraOptModule.MpzCurrent.xr = h
 					DraOptModule.MpzCurrent.yr = T
 					DraOptModule.MpzCurrent.Height2 = zrotate
-					DraOptModule.MpzCurrent.Thickness2 = sdeg
+					DraOptModule.MpzCurrent.Tilt = sdeg
 					DraOptModule.MpzCurrent.zrotate = edeg
 					DraOptModule.MpzCurrent.sdeg = x2
 					DraOptModule.MpzCurrent.edeg = y2
@@ -309,7 +309,7 @@ Partial Public Class DraOptCmd500
 					h = DraOptModule.MpzCurrent.xr
 					T = DraOptModule.MpzCurrent.yr
 					zrotate = DraOptModule.MpzCurrent.Height2
-					sdeg = DraOptModule.MpzCurrent.Thickness2
+					sdeg = DraOptModule.MpzCurrent.Tilt
 					edeg = DraOptModule.MpzCurrent.zrotate
 					x2 = DraOptModule.MpzCurrent.sdeg
 					y2 = DraOptModule.MpzCurrent.edeg
@@ -327,7 +327,7 @@ Partial Public Class DraOptCmd500
 					DraOptModule.MpzCurrent.xr = h
 					DraOptModule.MpzCurrent.yr = T
 					DraOptModule.MpzCurrent.Height2 = zrotate
-					DraOptModule.MpzCurrent.Thickness2 = sdeg
+					DraOptModule.MpzCurrent.Tilt = sdeg
 					DraOptModule.MpzCurrent.zrotate = edeg
 					DraOptModule.MpzCurrent.sdeg = x2
 					DraOptModule.MpzCurrent.edeg = y2
@@ -337,7 +337,7 @@ Partial Public Class DraOptCmd500
 					h = DraOptModule.MpzCurrent.xr
 					T = DraOptModule.MpzCurrent.yr
 					zrotate = DraOptModule.MpzCurrent.Height2
-					sdeg = DraOptModule.MpzCurrent.Thickness2
+					sdeg = DraOptModule.MpzCurrent.Tilt
 					edeg = DraOptModule.MpzCurrent.zrotate
 					x2 = DraOptModule.MpzCurrent.sdeg
 					y2 = DraOptModule.MpzCurrent.edeg
@@ -354,7 +354,7 @@ Partial Public Class DraOptCmd500
 					' In types 10 and 12, x1 and y1 carry height and thickness rather than a
 					' point.
 					DraOptModule.MpzCurrent.Height2 = x1
-					DraOptModule.MpzCurrent.Thickness2 = y1
+					DraOptModule.MpzCurrent.Tilt = y1
 				Else
 					atrtype = DraOptModule.MpzCurrent.atrid
 					paintmarker = DraOptModule.MpzCurrent.atrflag
@@ -364,7 +364,7 @@ Partial Public Class DraOptCmd500
 					ts_item = DraOptModule.MpzCurrent.tp
 					fvpyview = DraOptModule.MpzCurrent.FillRgb
 					x1 = DraOptModule.MpzCurrent.Height2
-					y1 = DraOptModule.MpzCurrent.Thickness2
+					y1 = DraOptModule.MpzCurrent.Tilt
 				End If
 				
 			Case 11 ' ●ソリッド（小孔）データセット(2)
@@ -460,7 +460,7 @@ Partial Public Class DraOptCmd500
 					DraOptModule.MpzCurrent.layerbit(9) = ts_dgsymbol
 					DraOptModule.MpzCurrent.layerbit(10) = ts_decsymbol
 					DraOptModule.MpzCurrent.layerbit(11) = ts_nodg
-					DraOptModule.MpzCurrent.Text2 = ts_Fontname
+					DraOptModule.MpzCurrent.text = ts_Fontname
 				Else
 					atrtype = DraOptModule.MpzCurrent.atrid
 					paintmarker = DraOptModule.MpzCurrent.atrflag
@@ -493,7 +493,7 @@ Partial Public Class DraOptCmd500
 					ts_dgsymbol = DraOptModule.MpzCurrent.layerbit(9)
 					ts_decsymbol = DraOptModule.MpzCurrent.layerbit(10)
 					ts_nodg = DraOptModule.MpzCurrent.layerbit(11)
-					ts_Fontname = DraOptModule.MpzCurrent.Text2
+					ts_Fontname = DraOptModule.MpzCurrent.text
 				End If
 			' Same mapping as type 23, field for field; a change to one must be made to the other.
 			Case 24 ' ●部品データセット(23.の座標を６配列に)
@@ -529,7 +529,7 @@ Partial Public Class DraOptCmd500
 					DraOptModule.MpzCurrent.layerbit(9) = ts_dgsymbol
 					DraOptModule.MpzCurrent.layerbit(10) = ts_decsymbol
 					DraOptModule.MpzCurrent.layerbit(11) = ts_nodg
-					DraOptModule.MpzCurrent.Text2 = ts_Fontname
+					DraOptModule.MpzCurrent.text = ts_Fontname
 				Else
 					atrtype = DraOptModule.MpzCurrent.atrid
 					paintmarker = DraOptModule.MpzCurrent.atrflag
@@ -562,7 +562,7 @@ Partial Public Class DraOptCmd500
 					ts_dgsymbol = DraOptModule.MpzCurrent.layerbit(9)
 					ts_decsymbol = DraOptModule.MpzCurrent.layerbit(10)
 					ts_nodg = DraOptModule.MpzCurrent.layerbit(11)
-					ts_Fontname = DraOptModule.MpzCurrent.Text2
+					ts_Fontname = DraOptModule.MpzCurrent.text
 				End If
 				
 			Case 25 ' ●マスク部品（旧タイプ）(2)(2)
@@ -581,7 +581,7 @@ Partial Public Class DraOptCmd500
 					DraOptModule.MpzCurrent.xsize = edeg
 					DraOptModule.MpzCurrent.ysize = x2
 					DraOptModule.MpzCurrent.zrotate = y2
-					DraOptModule.MpzCurrent.Text2 = ts_Fontname
+					DraOptModule.MpzCurrent.text = ts_Fontname
 				Else
 					atrtype = DraOptModule.MpzCurrent.atrid
 					paintmarker = DraOptModule.MpzCurrent.atrflag
@@ -597,7 +597,7 @@ Partial Public Class DraOptCmd500
 					edeg = DraOptModule.MpzCurrent.xsize
 					x2 = DraOptModule.MpzCurrent.ysize
 					y2 = DraOptModule.MpzCurrent.zrotate
-					ts_Fontname = DraOptModule.MpzCurrent.Text2
+					ts_Fontname = DraOptModule.MpzCurrent.text
 				End If
 				
 			Case 26 ' ●矢印データセット(4)
@@ -683,14 +683,14 @@ Partial Public Class DraOptCmd500
 					DraOptModule.MpzCurrent.refno = tp
 					DraOptModule.MpzCurrent.pid1 = lfillrgb
 					DraOptModule.MpzCurrent.pid2 = atrflag
-					DraOptModule.MpzCurrent.Text2 = ts_Fontname
+					DraOptModule.MpzCurrent.text = ts_Fontname
 				Else
 					atrtype = DraOptModule.MpzCurrent.atrid
 					paintmarker = DraOptModule.MpzCurrent.atrflag
 					tp = DraOptModule.MpzCurrent.refno
 					lfillrgb = DraOptModule.MpzCurrent.pid1
 					atrflag = DraOptModule.MpzCurrent.pid2
-					ts_Fontname = DraOptModule.MpzCurrent.Text2
+					ts_Fontname = DraOptModule.MpzCurrent.text
 				End If
 				
 			Case 49 ' ●ビュー制御データセット(2)
@@ -701,7 +701,7 @@ Partial Public Class DraOptCmd500
 					' Type 50 below has the same crossing.
 					DraOptModule.MpzCurrent.atrtype = tp
 					DraOptModule.MpzCurrent.refno = lfillrgb
-					DraOptModule.MpzCurrent.Text2 = ts_Fontname
+					DraOptModule.MpzCurrent.text = ts_Fontname
 					DraOptModule.MpzCurrent.X12 = x1
 					DraOptModule.MpzCurrent.Y12 = y1
 					DraOptModule.MpzCurrent.Z1 = h
@@ -717,7 +717,7 @@ Partial Public Class DraOptCmd500
 					paintmarker = DraOptModule.MpzCurrent.atrflag
 					tp = DraOptModule.MpzCurrent.atrtype
 					lfillrgb = DraOptModule.MpzCurrent.refno
-					ts_Fontname = DraOptModule.MpzCurrent.Text2
+					ts_Fontname = DraOptModule.MpzCurrent.text
 					x1 = DraOptModule.MpzCurrent.X12
 					y1 = DraOptModule.MpzCurrent.Y12
 					h = DraOptModule.MpzCurrent.Z1
@@ -740,7 +740,7 @@ Partial Public Class DraOptCmd500
 					DraOptModule.MpzCurrent.lightcolord = ts_item
 					DraOptModule.MpzCurrent.lightcolore = fvpyview
 					DraOptModule.MpzCurrent.lightcolors = szgx
-					DraOptModule.MpzCurrent.Text2 = ts_Fontname
+					DraOptModule.MpzCurrent.text = ts_Fontname
 					DraOptModule.MpzCurrent.X12 = x1
 					DraOptModule.MpzCurrent.Y12 = y1
 					DraOptModule.MpzCurrent.Z1 = h
@@ -761,7 +761,7 @@ Partial Public Class DraOptCmd500
 					ts_item = DraOptModule.MpzCurrent.lightcolord
 					fvpyview = DraOptModule.MpzCurrent.lightcolore
 					szgx = DraOptModule.MpzCurrent.lightcolors
-					ts_Fontname = DraOptModule.MpzCurrent.Text2
+					ts_Fontname = DraOptModule.MpzCurrent.text
 					x1 = DraOptModule.MpzCurrent.X12
 					y1 = DraOptModule.MpzCurrent.Y12
 					h = DraOptModule.MpzCurrent.Z1
@@ -783,14 +783,14 @@ Partial Public Class DraOptCmd500
 					' For user data, ts_Fontname carries owner and mtext carries Text2, and
 					' lfillrgb carries nbytes.
 					DraOptModule.MpzCurrent.owner = ts_Fontname
-					DraOptModule.MpzCurrent.Text2 = mtext
+					DraOptModule.MpzCurrent.text = mtext
 				Else
 					atrtype = DraOptModule.MpzCurrent.atrid
 					paintmarker = DraOptModule.MpzCurrent.atrflag
 					tp = DraOptModule.MpzCurrent.refno
 					lfillrgb = DraOptModule.MpzCurrent.nbytes
 					ts_Fontname = DraOptModule.MpzCurrent.owner
-					mtext = DraOptModule.MpzCurrent.Text2
+					mtext = DraOptModule.MpzCurrent.text
 				End If
 			Case 65 ' ●中心線データセット
 				If Getset_Renamed Then
@@ -906,7 +906,7 @@ Partial Public Class DraOptCmd500
 					DraOptModule.MpzCurrent.hatchno = fvpyview
 					DraOptModule.MpzCurrent.nHole = szgx
 					DraOptModule.MpzCurrent.Height2 = x1
-					DraOptModule.MpzCurrent.Thickness2 = y1
+					DraOptModule.MpzCurrent.Tilt = y1
 				Else
 					atrtype = DraOptModule.MpzCurrent.atrid
 					paintmarker = DraOptModule.MpzCurrent.atrflag
@@ -917,7 +917,7 @@ Partial Public Class DraOptCmd500
 					fvpyview = DraOptModule.MpzCurrent.hatchno
 					szgx = DraOptModule.MpzCurrent.nHole
 					x1 = DraOptModule.MpzCurrent.Height2
-					y1 = DraOptModule.MpzCurrent.Thickness2
+					y1 = DraOptModule.MpzCurrent.Tilt
 				End If
 				
 			Case 13 ' ●ハッチングデータセット(2)
@@ -975,9 +975,9 @@ Partial Public Class DraOptCmd500
 				
 			Case 78 ' ●ポイントピック、作画原点
 				If Getset_Renamed Then
-					DraOptModule.MpzCurrent.Text2 = ts_Fontname
+					DraOptModule.MpzCurrent.text = ts_Fontname
 				Else
-					ts_Fontname = DraOptModule.MpzCurrent.Text2
+					ts_Fontname = DraOptModule.MpzCurrent.text
 				End If
 			Case 79 ' 枠データセット
 				If Getset_Renamed Then

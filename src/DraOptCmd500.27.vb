@@ -666,11 +666,11 @@ Partial Public Class DraOptCmd500
         Dim d4 As Integer = makeByteLong(DraOptModule.MpzCurrent.ts_unit, DraOptModule.MpzCurrent.ts_unitdisp, DraOptModule.MpzCurrent.ts_item, DraOptModule.MpzCurrent.ts_hi5)
         ' s1 is empty, so no style name is sent. CharSpacing fills the slot that carries kankaku
         ' in VBSetTextStyleByIndex.
-        RaiseEvent DraSimpleCommand5(req, no, nMode, nKey, d3, d4, DraOptModule.MpzCurrent.ts_takasa, DraOptModule.MpzCurrent.ts_haba, DraOptModule.MpzCurrent.CharSpacing, s1, DraOptModule.MpzCurrent.ts_Fontname, ret)
+        RaiseEvent DraSimpleCommand5(req, no, nMode, nKey, d3, d4, DraOptModule.MpzCurrent.ts_takasa, DraOptModule.MpzCurrent.ts_haba, DraOptModule.MpzCurrent.ts_kankaku, s1, DraOptModule.MpzCurrent.ts_Fontname, ret)
         If ret <> 0 Then
             req = 5065
             ' The fourth part carries style here, where the index-based setters send 0.
-            nMode = makeByteLong(DraOptModule.MpzCurrent.ts_textflag, DraOptModule.MpzCurrent.ts_fitflag, DraOptModule.MpzCurrent.Flags, DraOptModule.MpzCurrent.style)
+            nMode = makeByteLong(DraOptModule.MpzCurrent.ts_textflag, DraOptModule.MpzCurrent.ts_fitflag, DraOptModule.MpzCurrent.flag, DraOptModule.MpzCurrent.style)
             nKey = makeByteLong(DraOptModule.MpzCurrent.ts_dgsymbol, DraOptModule.MpzCurrent.ts_decsymbol, DraOptModule.MpzCurrent.ts_nodg, DraOptModule.MpzCurrent.ts_nodec)
             ' ret is already nonzero on entry from 5064, so the handler must set it to 0 to report
             ' that 5065 failed. Otherwise this method returns True.
@@ -701,10 +701,10 @@ Partial Public Class DraOptCmd500
         nKey = makeByteLong(DraOptModule.MpzCurrent.ts_scaleflag, DraOptModule.MpzCurrent.ts_tateflag, DraOptModule.MpzCurrent.ts_charset, DraOptModule.MpzCurrent.ts_family)
         Dim d3 As Integer = makeByteLong(DraOptModule.MpzCurrent.ts_italic, DraOptModule.MpzCurrent.ts_bold, DraOptModule.MpzCurrent.ts_underline, DraOptModule.MpzCurrent.ts_strikeout)
         Dim d4 As Integer = makeByteLong(DraOptModule.MpzCurrent.ts_unit, DraOptModule.MpzCurrent.ts_unitdisp, DraOptModule.MpzCurrent.ts_item, DraOptModule.MpzCurrent.ts_hi5)
-        RaiseEvent DraSimpleCommand5(req, no, nMode, nKey, d3, d4, DraOptModule.MpzCurrent.ts_takasa, DraOptModule.MpzCurrent.ts_haba, DraOptModule.MpzCurrent.CharSpacing, s1, DraOptModule.MpzCurrent.ts_Fontname, ret)
+        RaiseEvent DraSimpleCommand5(req, no, nMode, nKey, d3, d4, DraOptModule.MpzCurrent.ts_takasa, DraOptModule.MpzCurrent.ts_haba, DraOptModule.MpzCurrent.ts_kankaku, s1, DraOptModule.MpzCurrent.ts_Fontname, ret)
         If ret <> 0 Then
             req = 5067
-            nMode = makeByteLong(DraOptModule.MpzCurrent.ts_textflag, DraOptModule.MpzCurrent.ts_fitflag, DraOptModule.MpzCurrent.Flags, DraOptModule.MpzCurrent.style)
+            nMode = makeByteLong(DraOptModule.MpzCurrent.ts_textflag, DraOptModule.MpzCurrent.ts_fitflag, DraOptModule.MpzCurrent.flag, DraOptModule.MpzCurrent.style)
             nKey = makeByteLong(DraOptModule.MpzCurrent.ts_dgsymbol, DraOptModule.MpzCurrent.ts_decsymbol, DraOptModule.MpzCurrent.ts_nodg, DraOptModule.MpzCurrent.ts_nodec)
             RaiseEvent DraSimpleCommand5(req, no, nMode, nKey, d3, d4, DraOptModule.MpzCurrent.ts_katamuki, DraOptModule.MpzCurrent.ts_pitch, ldata, s1, s2, ret)
             If ret = 0 Then

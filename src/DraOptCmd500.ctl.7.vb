@@ -502,7 +502,7 @@ Partial Public Class DraOptCmd500
             undo = .undo
             dimension = .dimension
 
-            dataX1 = .x1 : dataY1 = .y1 : x2 = .x2 : y2 = .y2 : h = .Height2 : T = .Tilt : r = .Radius : sdeg = .sdeg : edeg = .edeg : fillcolor = .fillcolor : fillrgb = .fillrgb : text = .text : style = .style : genten = .genten : kaiten = .kaiten
+            dataX1 = .X12 : dataY1 = .Y12 : x2 = .X22 : y2 = .Y22 : h = .Height2 : T = .Tilt : r = .Radius : sdeg = .sdeg : edeg = .edeg : fillcolor = .fillcolor : fillrgb = .fillrgb : text = .text : style = .style : genten = .genten : kaiten = .kaiten
             ' The same slots carry different fields depending on id, so the handler must decode
             ' them by id. For DP_T and DP_TS, dValue1-5 and nValue1-6 carry the text-style fields
             ' and the ts_* locals are filled. For every other id, the ts_* locals keep their zero

@@ -86,10 +86,10 @@ Partial Module DraOptModule
         Dim Group As Integer
         Dim undo As Integer
         Dim dimension As Integer
-        Dim x1 As Double
-        Dim y1 As Double
-        Dim x2 As Double
-        Dim y2 As Double
+        Dim X12 As Double
+        Dim Y12 As Double
+        Dim X22 As Double
+        Dim Y22 As Double
         Dim z1 As Double
         Dim z2 As Double
         Dim Height2 As Double
@@ -116,6 +116,11 @@ Partial Module DraOptModule
         Dim nline As Integer
         Dim ndivide As Integer
         Dim refno As Integer
+        Dim n As Double
+        Dim Arrow1Start1 As Double
+        Dim Arrow1Start2 As Double
+        Dim Arrow2Start1 As Double
+        Dim Arrow2Start2 As Double
         Dim text As String
         ''' <summary>
         ''' The ts_ fields match the fields of textstyle_tag by name. ts_prepost and

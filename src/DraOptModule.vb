@@ -56,6 +56,10 @@ Partial Module DraOptModule
     Public Const OBJ2_HATCHPAT3 As Short = 78
     Public Const OBJ2_HATCHGRAD As Short = 79
     Public Const OBJ2_ARRD As Short = 80
+    Public Enum enumDraDataType
+        DP_T = OBJ_TEXT
+        DP_TS = OBJ2_TEXT
+    End Enum
     Public Const CMARK As Integer = 254
     Public Const EMARK As Integer = 255
     Public Const POINT_TYPE_DEPEND As Short = 0

@@ -53,3 +53,16 @@ Public Class VectorObject
     End Sub
 
 End Class
+
+Public Class VectorObjectData
+
+    <JsonProperty("start_point")>
+    Public Property StartPoint As Vector3D
+
+    <JsonProperty("end_point")>
+    Public Property EndPoint As Vector3D
+
+    <JsonProperty("points")>
+    Public Property Points As List(Of Vector3D)
+
+End Class

@@ -1,5 +1,5 @@
 Imports ai.Conv3D
-Namespace Global.meldemex.Conv3D
+Namespace Global.ai.Conv3D
 Partial Public Class DraOptCmd500
     Inherits UserControl
 

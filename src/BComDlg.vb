@@ -1,0 +1,3 @@
+Public Class BComDlg
+    Public bret As Boolean
+End Class
