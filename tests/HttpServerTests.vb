@@ -1,0 +1,172 @@
+Imports System.Net
+Imports System.Net.Http
+Imports System.Text
+Imports CadHost
+Imports Newtonsoft.Json.Linq
+
+''' <summary>The dialog's server, started with its button, answering a real HttpClient.</summary>
+Public Class HttpServerTests
+    Private Shared ReadOnly Http As New HttpClient() With {.BaseAddress = New Uri("http://127.0.0.1:5000/"), .Timeout = TimeSpan.FromSeconds(30)}
+
+    Private Shared Function Started() As CommandSession
+        Dim s As New CommandSession()
+        s.Click("btnStart")
+        Return s
+    End Function
+
+    Private Shared Function Post(path As String, body As String) As HttpResponseMessage
+        Return Http.PostAsync(path, New StringContent(body, Encoding.UTF8, "application/json")).Result
+    End Function
+
+    Private Shared Function Draw(body As String) As JObject
+        Dim r = Post("draw/3dobject", body)
+        Assert.Equal(HttpStatusCode.OK, r.StatusCode)
+        Return JObject.Parse(r.Content.ReadAsStringAsync().Result)
+    End Function
+
+    Private Shared Function Layer(n As String) As JObject
+        Return JObject.Parse(Http.GetStringAsync("get/layerobject?layer=" & n).Result)
+    End Function
+
+    Private Shared Function Live(s As CommandSession) As List(Of HostRecord)
+        Return s.Ui(Function() s.Host.Records.Where(Function(r) Not r.Deleted).ToList())
+    End Function
+
+    <Fact>
+    Public Sub HealthIsServedAndLoggedUntilStopped()
+        Using s = Started()
+            Assert.Equal("OK", Http.GetStringAsync("health").Result)
+            Assert.Contains("GET /health", s.Text("txtLog"))
+            s.Click("btnStop")
+            Assert.Contains("HTTPサーバー停止", s.Text("txtLog"))
+            Assert.ThrowsAny(Of Exception)(Function() Http.GetStringAsync("health").Result)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LineOfThreePointsGivesTwo3DLines()
+        Using s = Started()
+            Dim reply = Draw("{""type"":""LINE"",""points"":[[0,0,0],[1,0,0],[1,1,1]]}")
+            Assert.Equal("LINE", reply("type").ToString())
+            Dim recs = Live(s)
+            Assert.Equal(2, recs.Count)
+            Assert.All(recs, Sub(r) Assert.Equal(19, r.Id))
+            Assert.Equal({1.0, 0.0, 1.0, 1.0, 0.0, 1.0}, recs(1).D.Take(6).ToArray())
+            Assert.Equal(1, s.Host.UndoSteps)
+        End Using
+    End Sub
+
+    <Theory>
+    <InlineData("{""type"":""3DPOLYGON"",""points"":[[0,0,0],[2,0,0],[2,2,0],[0,2,0]]}")>
+    <InlineData("{""points"":[[0,0,0],[2,0,0],[2,2,0],[0,2,0]]}")>
+    Public Sub PolygonComesBackAsOneClosed3DPolyline(body As String)
+        Using s = Started()
+            Draw(body)
+            Dim got = Layer("0")
+            Assert.Equal(1, CInt(got("count")))
+            Dim obj = got("results")(0)
+            Assert.Equal("3DPOLYLINE", obj("type").ToString())
+            Dim pts = obj("data")("points")
+            Assert.Equal(5, pts.Count())
+            Assert.Equal({2.0, 2.0, 0.0}, {CDbl(pts(2)("x")), CDbl(pts(2)("y")), CDbl(pts(2)("z"))})
+            Assert.True(JToken.DeepEquals(pts(0), pts(4)))
+        End Using
+    End Sub
+
+    <Theory>
+    <InlineData("{""type"":""CUBE"",""points"":[[0,0,0]],""size"":[2,4,6]}", 31)>
+    <InlineData("{""type"":""CYLINDER"",""points"":[[0,0,0]],""height"":3,""radius"":1,""edges"":6}", 45)>
+    <InlineData("{""type"":""CONE"",""points"":[[0,0,0]],""height"":3,""radius"":1,""edges"":6}", 32)>
+    <InlineData("{""type"":""SPHERE"",""points"":[[0,0,0]],""radius"":1,""edges"":6,""mode"":0}", 79)>
+    <InlineData("{""type"":""SPHERE"",""points"":[[0,0,0]],""radius"":1,""edges"":6,""mode"":1}", 62)>
+    <InlineData("{""type"":""FLOOR"",""points"":[[0,0,0],[4,0,0],[4,4,0],[0,4,0]],""height"":1}", 31)>
+    <InlineData("{""type"":""WALL"",""points"":[[0,0,0],[4,0,0],[4,4,0]],""height"":2,""width"":0,""closed"":false}", 11)>
+    <InlineData("{""type"":""COLUMN"",""points"":[[0,0,0],[1,0,0],[1,1,0],[0,1,0],[0,0,0],[0,0,3],[1,0,3],[1,1,3],[0,1,3],[0,0,3]]}", 31)>
+    Public Sub ShapeIsOnePackageCountingAllItsRecords(body As String, records As Integer)
+        Using s = Started()
+            Draw(body)
+            Dim recs = Live(s)
+            Assert.Equal(48, recs(0).Id)
+            Assert.Equal(records, recs(0).NData)
+            Assert.Equal(records, recs.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CubeIsCentredOnItsPointWithItsSize()
+        Using s = Started()
+            Draw("{""type"":""CUBE"",""points"":[[10,20,30]],""size"":[2,4,6]}")
+            Dim xs = Live(s).Where(Function(r) r.Id = 19).SelectMany(Function(r) {r.D(0), r.D(2)}).ToList()
+            Dim zs = Live(s).Where(Function(r) r.Id = 19).SelectMany(Function(r) {r.D(4), r.D(5)}).ToList()
+            Assert.Equal(9.0, xs.Min())
+            Assert.Equal(11.0, xs.Max())
+            Assert.Equal(27.0, zs.Min())
+            Assert.Equal(33.0, zs.Max())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SphereModeOtherThanZeroIsTheUpperHalf()
+        Using s = Started()
+            Draw("{""type"":""SPHERE"",""points"":[[0,0,5]],""radius"":2,""edges"":8,""mode"":1}")
+            Dim zs = Live(s).Where(Function(r) r.Id = 19).SelectMany(Function(r) {r.D(4), r.D(5)}).ToList()
+            Assert.Equal(5.0, zs.Min(), 9)
+            Assert.Equal(7.0, zs.Max(), 9)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PackageDrawsEachObjectAsOneUndoStep()
+        Using s = Started()
+            Dim reply = Draw("{""package_name"":""p1"",""objects"":[{""type"":""LINE"",""points"":[[0,0,0],[1,0,0]]},{""type"":""CUBE"",""points"":[[5,5,5]],""size"":[1,1,1]}]}")
+            Assert.Equal("PACKAGE", reply("type").ToString())
+            Assert.Equal("p1", reply("package_name").ToString())
+            Assert.Equal(2, CInt(reply("count")))
+            Dim recs = Live(s)
+            Assert.Equal(1 + 31, recs.Count)
+            Assert.Equal(48, recs(1).Id)
+            Assert.Equal(1, s.Host.UndoSteps)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LayerColourSelectAndDeleteReachTheHost()
+        Using s = Started()
+            Draw("{""type"":""LINE"",""points"":[[0,0,0],[1,0,0]]}")
+            Assert.Contains("""layer"":2", Http.GetStringAsync("set/layer?layer=2").Result)
+            Assert.Contains("""color"":5", Http.GetStringAsync("set/color?color=5").Result)
+            Assert.Equal(2, s.Host.CLayer)
+            Assert.Equal(5, s.Host.CColor)
+            Draw("{""type"":""LINE"",""points"":[[7,7,7],[8,8,8]]}")
+            Dim last = Live(s).Last()
+            Assert.Equal(2, last.Layer)
+            Assert.Equal(5, last.Color)
+
+            Dim got = Layer("2")
+            Assert.Equal(1, CInt(got("count")))
+            Assert.Equal("3DLINE", got("results")(0)("type").ToString())
+            Assert.Equal(7.0, CDbl(got("results")(0)("data")("start_point")("x")))
+
+            Dim del = Post("delete/selectedobject", "")
+            Assert.Equal(HttpStatusCode.OK, del.StatusCode)
+            Assert.Equal(1, Live(s).Count)
+            Assert.Equal(0, CInt(Layer("2")("count")))
+            Assert.Equal(1, CInt(Layer("0")("count")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BadRequestsGetTheirErrorCodes()
+        Using s = Started()
+            Assert.Equal(HttpStatusCode.BadRequest, Http.GetAsync("get/layerobject?layer=abc").Result.StatusCode)
+            Assert.Equal(HttpStatusCode.BadRequest, Http.GetAsync("set/layer?layer=-1").Result.StatusCode)
+            Assert.Equal(HttpStatusCode.BadRequest, Http.GetAsync("set/color").Result.StatusCode)
+            Assert.Equal(HttpStatusCode.MethodNotAllowed, Http.GetAsync("draw/3dobject").Result.StatusCode)
+            Assert.Equal(HttpStatusCode.InternalServerError, Post("draw/3dobject", "{broken").StatusCode)
+            Assert.Equal(HttpStatusCode.InternalServerError, Post("draw/3dobject", "{""type"":""TORUS"",""points"":[[0,0,0]]}").StatusCode)
+            Assert.Contains("TORUS", s.Text("txtLog"))
+            Assert.Equal(HttpStatusCode.NotFound, Http.GetAsync("nope").Result.StatusCode)
+            Assert.Empty(Live(s))
+        End Using
+    End Sub
+End Class
