@@ -60,7 +60,11 @@ Public NotInheritable Class CommandSession
         Dim limit = DateTime.Now.AddSeconds(seconds)
         While DateTime.Now < limit
             Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault()
-            If f IsNot Nothing AndAlso f.IsHandleCreated AndAlso f.Visible Then Return f
+            ' Shown twice in a row: under Mono a form may still recreate its handle while it opens.
+            If f IsNot Nothing AndAlso f.IsHandleCreated AndAlso f.Visible Then
+                Thread.Sleep(200)
+                If f.IsHandleCreated AndAlso f.Visible Then Return f
+            End If
             Thread.Sleep(50)
         End While
         Return Nothing

@@ -203,14 +203,12 @@ Public Class CadHost
     ''' <summary>AtrMode 3 is the layer; mode 0 selects the records of that value.</summary>
     Private Sub SetSelectFlagByAttrib(ByRef atrMode As Integer, ByRef atrValue As Integer, ByRef mode As Integer, ByRef draw As Integer)
         If atrMode <> 3 Then Return
-        Dim count As Integer
-        For Each r In Records
-            If r.Layer = atrValue AndAlso Not r.Deleted Then
-                r.Selected = (mode = 0)
-                count += 1
+        For i As Integer = 0 To Records.Count - 1
+            If Records(i).Layer = atrValue AndAlso Not Records(i).Deleted Then
+                Records(i).Selected = (mode = 0)
+                Log($"{If(mode = 0, "select", "unselect")} #{i} (layer {atrValue})")
             End If
         Next
-        Log($"select layer {atrValue}: {count} records")
     End Sub
 
     Private Sub GetSelectedData(ByRef target As Integer, ByRef nStart As Integer, ByRef nEnd As Integer, ByRef result As Integer)
@@ -225,15 +223,13 @@ Public Class CadHost
     End Sub
 
     Private Sub DeleteSelectedData(ByRef nStart As Integer)
-        Dim count As Integer
         For i As Integer = Math.Max(nStart, 0) To Records.Count - 1
             If Records(i).Selected AndAlso Not Records(i).Deleted Then
                 Records(i).Deleted = True
                 Records(i).Selected = False
-                count += 1
+                Log($"delete #{i}")
             End If
         Next
-        Log($"delete {count} records")
     End Sub
 End Class
 
