@@ -266,9 +266,9 @@ Partial Public Class DraOptCmd500
 					DraOptModule.MpzCurrent.xrotate = edeg
 					DraOptModule.MpzCurrent.yrotate = x2
 					DraOptModule.MpzCurrent.zscale = y2
-					' For this type Text2 travels in ts_Fontname, not mtext. Types 23, 24, 25, 48,
+					' For this type text travels in ts_Fontname, not mtext. Types 23, 24, 25, 48,
 					' 49, 50 and 78 do the same, while the text types and type 51 use mtext for
-					' Text2.
+					' text.
 					DraOptModule.MpzCurrent.text = ts_Fontname
 				Else
 					atrtype = DraOptModule.MpzCurrent.atrid
@@ -780,7 +780,7 @@ Partial Public Class DraOptCmd500
 					DraOptModule.MpzCurrent.atrflag = paintmarker
 					DraOptModule.MpzCurrent.refno = tp
 					DraOptModule.MpzCurrent.nbytes = lfillrgb
-					' For user data, ts_Fontname carries owner and mtext carries Text2, and
+					' For user data, ts_Fontname carries owner and mtext carries text, and
 					' lfillrgb carries nbytes.
 					DraOptModule.MpzCurrent.owner = ts_Fontname
 					DraOptModule.MpzCurrent.text = mtext

@@ -664,7 +664,7 @@ Partial Public Class DraOptCmd500
         nKey = makeByteLong(DraOptModule.MpzCurrent.ts_scaleflag, DraOptModule.MpzCurrent.ts_tateflag, DraOptModule.MpzCurrent.ts_charset, DraOptModule.MpzCurrent.ts_family)
         Dim d3 As Integer = makeByteLong(DraOptModule.MpzCurrent.ts_italic, DraOptModule.MpzCurrent.ts_bold, DraOptModule.MpzCurrent.ts_underline, DraOptModule.MpzCurrent.ts_strikeout)
         Dim d4 As Integer = makeByteLong(DraOptModule.MpzCurrent.ts_unit, DraOptModule.MpzCurrent.ts_unitdisp, DraOptModule.MpzCurrent.ts_item, DraOptModule.MpzCurrent.ts_hi5)
-        ' s1 is empty, so no style name is sent. CharSpacing fills the slot that carries kankaku
+        ' s1 is empty, so no style name is sent. ts_kankaku fills the slot that carries kankaku
         ' in VBSetTextStyleByIndex.
         RaiseEvent DraSimpleCommand5(req, no, nMode, nKey, d3, d4, DraOptModule.MpzCurrent.ts_takasa, DraOptModule.MpzCurrent.ts_haba, DraOptModule.MpzCurrent.ts_kankaku, s1, DraOptModule.MpzCurrent.ts_Fontname, ret)
         If ret <> 0 Then
