@@ -58,7 +58,7 @@ Partial Class frmShowMD
         rdoShowClaude.Size = New System.Drawing.Size(72, 22)
         rdoShowClaude.TabIndex = 2
         rdoShowClaude.TabStop = True
-        rdoShowClaude.Text = "CLAIDE.md"
+        rdoShowClaude.Text = "CLAUDE.md"
         rdoShowClaude.UseVisualStyleBackColor = True
         ' 
         ' RadioButton1

@@ -100,6 +100,7 @@ Public Class ClaudeAndGuideTests
             Dim box = viewer.Controls.Find("RichTextBox1", True)(0)
             Dim shown = Function() CStr(viewer.Invoke(New Func(Of String)(Function() box.Text)))
             Assert.Contains("mcp__dracad__", shown())
+            Assert.Equal("CLAUDE.md", CStr(viewer.Invoke(New Func(Of String)(Function() viewer.Controls.Find("rdoShowClaude", True)(0).Text))))
             viewer.Invoke(New Action(Sub() CType(viewer.Controls.Find("RadioButton1", True)(0), RadioButton).Checked = True))
             Assert.Contains("/draw/3dobject", shown())
             viewer.Invoke(New Action(Sub() CType(viewer.Controls.Find("btnClose", True)(0), Button).PerformClick()))

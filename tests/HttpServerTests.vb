@@ -105,6 +105,33 @@ Public Class HttpServerTests
         End Using
     End Sub
 
+    ''' <summary>True when a face edge runs along the line where D(i) (x for 0, y for 1) is v.</summary>
+    Private Shared Function EdgeOn(s As CommandSession, i As Integer, v As Double) As Boolean
+        Return Live(s).Any(Function(r) r.Id = 19 AndAlso Math.Abs(r.D(i) - v) < 0.000000001 AndAlso
+                               Math.Abs(r.D(i + 2) - v) < 0.000000001 AndAlso Math.Abs(r.D(1 - i) - r.D(3 - i)) > 1)
+    End Function
+
+    <Fact>
+    Public Sub ThickWallsAreMitredAtTheirCornersOpenOrClosed()
+        Using s = Started()
+            Draw("{""type"":""WALL"",""points"":[[0,0,0],[10,0,0],[10,8,0]],""height"":3,""width"":0.2,""closed"":false}")
+            Dim corners = Function() Live(s).Where(Function(r) r.Id = 19).Select(Function(r) (Math.Round(r.D(0), 9), Math.Round(r.D(1), 9))).ToList()
+            Assert.Contains((10.1, -0.1), corners())
+            Assert.Contains((9.9, 0.1), corners())
+            Assert.Equal(51, Live(s)(0).NData)
+
+            Draw("{""type"":""WALL"",""points"":[[20,0,0],[30,0,0],[30,8,0],[20,8,0]],""height"":3,""width"":0.2,""closed"":true}")
+            Assert.Equal(81, Live(s)(51).NData)
+            ' a face on each of the four sides, mitred where the ring closes at (20, 0)
+            Assert.Contains((19.9, -0.1), corners())
+            Assert.Contains((20.1, 0.1), corners())
+            Assert.True(EdgeOn(s, 1, 8.1))
+            Assert.True(EdgeOn(s, 0, 30.1))
+            Assert.True(EdgeOn(s, 0, 19.9))
+            Assert.True(EdgeOn(s, 0, 20.1))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub SphereModeOtherThanZeroIsTheUpperHalf()
         Using s = Started()
