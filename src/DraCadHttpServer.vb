@@ -98,6 +98,10 @@ Public Class DraCadHttpServer
 
         Catch ex As Exception
             _isRunning = False
+            If _listener IsNot Nothing Then
+                _listener.Close()
+                _listener = Nothing
+            End If
             WriteLog($"[{DateTime.Now:HH:mm:ss}] サーバー起動エラー: {ex.ToString()}")
         End Try
     End Sub
