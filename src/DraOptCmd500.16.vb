@@ -692,7 +692,6 @@ Partial Public Class DraOptCmd500
         VBGetBackColor = result
     End Function
     Friend Function VBSetBackColor(ByVal m_BackColor As Integer)
-        m_BackColor = 0
         RaiseEvent DraSetBackColor(m_BackColor)
     End Function
     Friend Function VBGetHighColor() As Integer
