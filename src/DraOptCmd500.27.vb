@@ -130,7 +130,7 @@ Partial Public Class DraOptCmd500
 
             nMode = makeByteLong(T.textflag, T.fitflag, T.flag, 0)
 
-            nKey = makeByteLong(T.dgsymbol, T.nodg, T.nodec, 0)
+            nKey = makeByteLong(T.dgsymbol, T.decsymbol, T.nodg, T.nodec)
 
             ' tag1 and result still hold the packed style and unit words from the first request,
             ' so 5035 sends them again unchanged.
@@ -180,7 +180,7 @@ Partial Public Class DraOptCmd500
 
             nMode = makeByteLong(T.textflag, T.fitflag, T.flag, 0)
 
-            nKey = makeByteLong(T.dgsymbol, T.nodg, T.nodec, 0)
+            nKey = makeByteLong(T.dgsymbol, T.decsymbol, T.nodg, T.nodec)
 
 
             ' nIndex goes back in as the last argument. The method returns whatever the handler
