@@ -409,9 +409,9 @@ Partial Module DraOptModule
     Public Function GetLTypeDefLength(ByVal pDef() As Short) As Double
 
         If IntPtr.Size = 4 Then
-            GetLTypeDefLength32(pDef)
+            GetLTypeDefLength = GetLTypeDefLength32(pDef)
         Else
-            GetLTypeDefLength64(pDef)
+            GetLTypeDefLength = GetLTypeDefLength64(pDef)
         End If
 
     End Function
@@ -530,8 +530,8 @@ Partial Module DraOptModule
         ' strupr is only overwritten after the call returns, so on any path the caller's variable
         ' is replaced by sb2's contents.
         Dim sb1 As New Text.StringBuilder
-        Dim sb2 As New Text.StringBuilder
         sb1.Append(strlwr)
+        Dim sb2 As New Text.StringBuilder(sb1.Length + 1)
         If IntPtr.Size = 4 Then
             HanToZen = HanToZen32(sb1, sb2)
         Else
@@ -838,7 +838,7 @@ Partial Module DraOptModule
         If IntPtr.Size = 4 Then
             GrayScaleRGB = GrayScaleRGB32(rgb_Renamed)
         Else
-            GrayScaleRGB = GrayScaleRGB32(rgb_Renamed)
+            GrayScaleRGB = GrayScaleRGB64(rgb_Renamed)
         End If
     End Function
 
