@@ -201,7 +201,7 @@ Partial Friend Module DraOptModule
            If (IntPtr.Size = 4) Then
                GetEllipseAngle = GetEllipseAngle32(rx, ry, degRotate, angle, nE2C, nRadian)
            Else
-               GetEllipseAngle = GetEllipseAngle32(rx, ry, degRotate, angle, nE2C, nRadian)
+               GetEllipseAngle = GetEllipseAngle64(rx, ry, degRotate, angle, nE2C, nRadian)
            End If
        End Function
 
@@ -220,7 +220,7 @@ Partial Friend Module DraOptModule
        ''' assigned after either branch, so it is set even when the call reports failure.
        ''' </summary>
        Function GetCommonAppDataPath(ByRef strPath As String) As Integer
-           Dim buf As StringBuilder = New StringBuilder()
+           Dim buf As StringBuilder = New StringBuilder(260)
            If (IntPtr.Size = 4) Then
                GetCommonAppDataPath = GetCommonAppDataPath32(buf)
            Else
