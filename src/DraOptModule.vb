@@ -311,7 +311,7 @@ Partial Module DraOptModule
     Public Const LINETYPE_DASHDOTDOT As Short = 5
     Public Const FLAG_SELECT As Integer = 1
     Public Const FLAG_INVISIBLE As Integer = 2
-    Public Const FLAG_NOSNAP As Integer = 2
+    Public Const FLAG_NOSNAP As Integer = 4
     Public Const FLAG_POLY As Integer = 8
     Public Const FLAG_ARC_REVERSE As Integer = 16
     ''' <summary>
@@ -1492,9 +1492,9 @@ Partial Module DraOptModule
     Private Declare Sub DoubleToString64 Lib "DRAGEN1264" Alias "DoubleToString" (ByVal a As Double, <MarshalAs(UnmanagedType.LPStr)> ByVal s As System.Text.StringBuilder, ByVal nPoint As Integer)
 
 
-    Private Declare Sub MSBinToIEEE32 Lib "DRAGEN12" (ByVal msbin As Single(), <[In](), Out()> ByVal ieee As Single())
+    Private Declare Sub MSBinToIEEE32 Lib "DRAGEN12" Alias "MSBinToIEEE" (ByVal msbin As Single(), <[In](), Out()> ByVal ieee As Single())
 
-    Private Declare Sub MSBinToIEEE64 Lib "DRAGEN1264" (ByVal msbin As Single(), <[In](), Out()> ByVal ieee As Single())
+    Private Declare Sub MSBinToIEEE64 Lib "DRAGEN1264" Alias "MSBinToIEEE" (ByVal msbin As Single(), <[In](), Out()> ByVal ieee As Single())
 
 
     ''' <summary>
