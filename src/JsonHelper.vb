@@ -75,7 +75,7 @@ Public NotInheritable Class JsonHelper
         For Each item In items
             Dim obj As New JObject()
             For Each kvp In item
-                obj(kvp.Key) = JToken.FromObject(kvp.Value)
+                obj(kvp.Key) = If(kvp.Value Is Nothing, JValue.CreateNull(), JToken.FromObject(kvp.Value))
             Next
             array.Add(obj)
         Next
@@ -129,7 +129,7 @@ Public NotInheritable Class JsonHelper
     Public Shared Function ConvertDictionaryToJson(data As Dictionary(Of String, Object)) As String
         Dim jsonObj As New JObject()
         For Each kvp In data
-            jsonObj(kvp.Key) = JToken.FromObject(kvp.Value)
+            jsonObj(kvp.Key) = If(kvp.Value Is Nothing, JValue.CreateNull(), JToken.FromObject(kvp.Value))
         Next
         Return jsonObj.ToString(Formatting.Indented)
     End Function
@@ -139,7 +139,7 @@ Public NotInheritable Class JsonHelper
         For Each dataDict In dataList
             Dim jsonObj As New JObject()
             For Each kvp In dataDict
-                jsonObj(kvp.Key) = JToken.FromObject(kvp.Value)
+                jsonObj(kvp.Key) = If(kvp.Value Is Nothing, JValue.CreateNull(), JToken.FromObject(kvp.Value))
             Next
             jsonArray.Add(jsonObj)
         Next
@@ -211,7 +211,7 @@ Public NotInheritable Class JsonHelper
         ' passed in still wins over a metadata "message".
         If metadata IsNot Nothing Then
             For Each kvp In metadata
-                response(kvp.Key) = JToken.FromObject(kvp.Value)
+                response(kvp.Key) = If(kvp.Value Is Nothing, JValue.CreateNull(), JToken.FromObject(kvp.Value))
             Next
         End If
 

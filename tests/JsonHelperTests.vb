@@ -42,6 +42,8 @@ Public Class JsonHelperTests
         Assert.Equal("v", JArray.Parse(JsonHelper.CreateObjectArray(rows))(0)("k").ToString())
         Assert.Equal("v", JArray.Parse(JsonHelper.ConvertListToJson(rows))(0)("k").ToString())
         Assert.Equal("v", JObject.Parse(JsonHelper.ConvertDictionaryToJson(rows(0)))("k").ToString())
+        Dim withNothing As New Dictionary(Of String, Object) From {{"k", Nothing}}
+        Assert.Equal(JTokenType.Null, JObject.Parse(JsonHelper.ConvertDictionaryToJson(withNothing))("k").Type)
     End Sub
 
     <Fact>
