@@ -142,6 +142,9 @@ ErrorExit:
     End Sub
 
     Public Function MakeLine3D(ByVal dx0 As Double, ByVal dy0 As Double, ByVal dz0 As Double, ByVal dx1 As Double, ByVal dy1 As Double, ByVal dz1 As Double)
+        ' アクティブ属性を退避する
+        mObj.VBPushActiveAtr()
+
         Dim nID As Integer = mObj.VBSet3DLine(dx0, dy0, dz0, dx1, dy1, dz1)
         ' DataManager の CreateDate を更新 （これを呼ばないと、ObjectList.Update時に、Addされたものを削除してしまう）
         mObj.VBSetCreateDate(nID)
