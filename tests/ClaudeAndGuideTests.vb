@@ -106,4 +106,20 @@ Public Class ClaudeAndGuideTests
             viewer.Invoke(New Action(Sub() CType(viewer.Controls.Find("btnClose", True)(0), Button).PerformClick()))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub MissingGuideFilesShowWhyInTheViewer()
+        UseRunFolder(False)
+        Using s As New CommandSession()
+            s.Dialog.BeginInvoke(New Action(Sub() s.Find(Of Button)("btnShowMD").PerformClick()))
+            Dim viewer = CommandSession.WaitForForm(Of frmShowMD)()
+            Assert.NotNull(viewer)
+            Dim box = viewer.Controls.Find("RichTextBox1", True)(0)
+            Dim shown = Function() CStr(viewer.Invoke(New Func(Of String)(Function() box.Text)))
+            Assert.Contains("CLAUDE.md", shown())
+            viewer.Invoke(New Action(Sub() CType(viewer.Controls.Find("RadioButton1", True)(0), RadioButton).Checked = True))
+            Assert.Contains("DRACAD_SKILL.md", shown())
+            viewer.Invoke(New Action(Sub() CType(viewer.Controls.Find("btnClose", True)(0), Button).PerformClick()))
+        End Using
+    End Sub
 End Class
