@@ -129,6 +129,10 @@ Public Class HttpServerTests
             Assert.True(EdgeOn(s, 0, 30.1))
             Assert.True(EdgeOn(s, 0, 19.9))
             Assert.True(EdgeOn(s, 0, 20.1))
+
+            ' the last segment of an open wall ends at its last point's z
+            Draw("{""type"":""WALL"",""points"":[[40,0,0],[50,0,0],[50,8,2]],""height"":3,""width"":0.2,""closed"":false}")
+            Assert.Equal(5.0, Live(s).Where(Function(r) r.Id = 19).Max(Function(r) Math.Max(r.D(4), r.D(5))), 9)
         End Using
     End Sub
 

@@ -683,7 +683,7 @@ ErrorHandler:
         Dim nStorePackage As Long
 
         'get normal vector
-        UserCommand.mObj.VBGetNormalVectorArray(ndata + 1, xp, yp, zp, NZ, NY, NZ)
+        UserCommand.mObj.VBGetNormalVectorArray(ndata + 1, xp, yp, zp, NX, NY, NZ)
 
 
         'normal vector & flooe plane id display
@@ -909,7 +909,7 @@ ErrorHandler:
                 tbzlast = ubz(0)
             Else
                 tbz0 = ubz(m_nData - 2)
-                tbzlast = ubz(m_nData - 2)
+                tbzlast = ubz(m_nData - 1)
                 bAns = KabeIchiSub(width / 2, ubx(m_nData - 2), uby(m_nData - 2), ubx(m_nData - 1), uby(m_nData - 1), lsx, lsx, llx, lly)
                 If Not bAns Then Exit Function
                 bAns = KabeIchiSub(-width / 2, ubx(m_nData - 2), uby(m_nData - 2), ubx(m_nData - 1), uby(m_nData - 1), lsx, lsx, luu, llv)
