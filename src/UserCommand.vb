@@ -229,16 +229,16 @@ ErrorExit:
             nID = MpzCurrent.Id
 
             Select Case nID
-                Case 2, 19
+                Case OBJ_LINE, OBJ_3DLINE
                     ' 線分（2D=2, 3D=19）
                     Dim obj As New VectorObject()
-                    If nID = 19 Then obj.Type = "3DLINE" Else obj.Type = "LINE"
+                    If nID = OBJ_3DLINE Then obj.Type = "3DLINE" Else obj.Type = "LINE"
                     obj.Data.StartPoint = New Vector3D(MpzCurrent.X12, MpzCurrent.Y12, MpzCurrent.Z1)
                     obj.Data.EndPoint = New Vector3D(MpzCurrent.X22, MpzCurrent.Y22, MpzCurrent.Z2)
                     objects.Add(obj)
                     idx += 1
 
-                Case 10, 18
+                Case OBJ_POLYLINE, OBJ_3DPOLY
                     ' ポリゴン（2D=10, 3D=18）
                     nNData = MpzCurrent.ndata
                     Dim polyID As Integer = nID
@@ -249,7 +249,7 @@ ErrorExit:
                         pts.Add(New Vector3D(MpzCurrent.X22, MpzCurrent.Y22, MpzCurrent.Z2))
                     Next
                     Dim obj As New VectorObject()
-                    If polyID = 18 Then obj.Type = "3DPOLYLINE" Else obj.Type = "POLYLINE"
+                    If polyID = OBJ_3DPOLY Then obj.Type = "3DPOLYLINE" Else obj.Type = "POLYLINE"
                     obj.Data.Points = pts
                     objects.Add(obj)
                     idx += nNData
@@ -276,16 +276,16 @@ ErrorExit:
             Dim nID As Integer = MpzCurrent.Id
 
             Select Case nID
-                Case 2, 19
+                Case OBJ_LINE, OBJ_3DLINE
                     ' 線分（2D=2,3D=19）
                     Dim obj As New VectorObject()
-                    If nID = 19 Then obj.Type = "3DLINE" Else obj.Type = "LINE"
+                    If nID = OBJ_3DLINE Then obj.Type = "3DLINE" Else obj.Type = "LINE"
                     obj.Data.StartPoint = New Vector3D(MpzCurrent.X12, MpzCurrent.Y12, MpzCurrent.Z1)
                     obj.Data.EndPoint = New Vector3D(MpzCurrent.X22, MpzCurrent.Y22, MpzCurrent.Z2)
                     objects.Add(obj)
                     idx += 1
 
-                Case 10, 18
+                Case OBJ_POLYLINE, OBJ_3DPOLY
                     ' ポリライン（2D=10,3D=18）
                     ' LINE/3DLINE（2,19）の集まりとして抽出
                     Dim polyID As Integer = nID
@@ -300,14 +300,14 @@ ErrorExit:
                             Dim next_idx As Integer = idx + j
                             If next_idx > iend Then Exit For
                             mObj.VBGetData(next_idx)
-                            If MpzCurrent.Id = 2 OrElse MpzCurrent.Id = 19 Then
+                            If MpzCurrent.Id = OBJ_LINE OrElse MpzCurrent.Id = OBJ_3DLINE Then
                                 If pts.Count = 0 Then pts.Add(New Vector3D(MpzCurrent.X12, MpzCurrent.Y12, MpzCurrent.Z1))
                                 pts.Add(New Vector3D(MpzCurrent.X22, MpzCurrent.Y22, MpzCurrent.Z2))
                             End If
                         Next
                         If pts.Count >= 2 Then
                             Dim obj As New VectorObject()
-                            If polyID = 18 Then obj.Type = "3DPOLYLINE" Else obj.Type = "POLYLINE"
+                            If polyID = OBJ_3DPOLY Then obj.Type = "3DPOLYLINE" Else obj.Type = "POLYLINE"
                             obj.Data.Points = pts
                             objects.Add(obj)
                         End If
@@ -352,31 +352,31 @@ ErrorExit:
     Private Function getID(nID As Integer) As String
         Dim strID = ""
         Select Case nID
-            Case 1
+            Case OBJ_POINT
                 strID = "OBJ_POINT"
-            Case 2
+            Case OBJ_LINE
                 strID = "OBJ_LINE"
-            Case 3
+            Case OBJ_CIRCLE
                 strID = "OBJ_CIRCLE"
-            Case 4
+            Case OBJ_ARC
                 strID = "OBJ_ARC"
-            Case 5
+            Case OBJ_TEXT
                 strID = "OBJ_TEXT"
-            Case 6
+            Case OBJ_BLOCK
                 strID = "OBJ_BLOCK"
-            Case 7
+            Case OBJ_ELLIPSE
                 strID = "OBJ_ELLIPSE"
-            Case 8
+            Case OBJ_EARC
                 strID = "OBJ_EARC"
-            Case 9
+            Case OBJ_POLYGON
                 strID = "OBJ_POLYGON"
-            Case 10
+            Case OBJ_POLYLINE
                 strID = "OBJ_POLYLINE"
-            Case 11
+            Case OBJ_2DHOLE
                 strID = "OBJ_2DHOLE"
-            Case 12
+            Case OBJ_EXTPOLY
                 strID = "OBJ_EXTPOLY"
-            Case 13
+            Case OBJ_HATCH
                 strID = "OBJ_HATCH"
         End Select
 
@@ -395,7 +395,7 @@ ErrorExit:
             nID = MpzCurrent.Id
 
             Select Case nID
-                Case 10, 18
+                Case OBJ_POLYLINE, OBJ_3DPOLY
                     nNData = MpzCurrent.ndata
                     addDump(getID(nID))
 

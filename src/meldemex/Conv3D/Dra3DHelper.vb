@@ -31,7 +31,7 @@ Module Dra3DHelper
 
         ' These are set after gMpz_Initialize and VBGetActiveAtr, so they are the values in effect
         ' when the record is added.
-        MpzCurrent.Id = 48
+        MpzCurrent.Id = OBJ_PACKAGE
         MpzCurrent.ndata = 1
         MpzCurrent.atrflag = 3
         ' target 0 uses the VB* calls and 1 the *WBZ calls. Any other value adds no record and
