@@ -1,5 +1,0 @@
-Partial Public Class DraOptCmd500
-    Inherits System.Windows.Forms.UserControl
-    Implements DraOptCmd500Method
-
-End Class

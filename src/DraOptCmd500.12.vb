@@ -1,7 +1,0 @@
-Option Strict Off
-Option Explicit On
-
-Partial Public Class DraOptCmd500
-    Inherits System.Windows.Forms.UserControl
-
-End Class

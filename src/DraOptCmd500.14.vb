@@ -1,5 +1,0 @@
-Partial Public Class DraOptCmd500
-    Inherits UserControl
-
-
-End Class

@@ -1,4 +1,0 @@
-Partial Public Class DraOptCmd500
-    Inherits System.Windows.Forms.UserControl
-
-End Class
