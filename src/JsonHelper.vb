@@ -194,7 +194,7 @@ Public NotInheritable Class JsonHelper
         paginationInfo("total_count") = totalCount
         ' Rounds up, e.g. 45 items at 20 per page gives 2.25, written as 3.0 because the value
         ' stays a Double.
-        paginationInfo("total_pages") = Math.Ceiling(CDbl(totalCount) / CDbl(pageSize))
+        paginationInfo("total_pages") = Math.Ceiling(totalCount / pageSize)
 
         response("pagination") = paginationInfo
 
