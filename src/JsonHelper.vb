@@ -65,6 +65,13 @@ Public NotInheritable Class JsonHelper
         Return response.ToString(Formatting.Indented)
     End Function
 
+    ''' <summary>
+    ''' JToken.FromObject throws for Nothing, so a Nothing value is written as a JSON null.
+    ''' </summary>
+    Private Shared Function ToToken(value As Object) As JToken
+        Return If(value Is Nothing, JValue.CreateNull(), JToken.FromObject(value))
+    End Function
+
     Public Shared Function CreateSimpleArray(items As List(Of String)) As String
         Dim array As New JArray(items)
         Return array.ToString(Formatting.Indented)
@@ -75,7 +82,7 @@ Public NotInheritable Class JsonHelper
         For Each item In items
             Dim obj As New JObject()
             For Each kvp In item
-                obj(kvp.Key) = If(kvp.Value Is Nothing, JValue.CreateNull(), JToken.FromObject(kvp.Value))
+                obj(kvp.Key) = ToToken(kvp.Value)
             Next
             array.Add(obj)
         Next
@@ -129,7 +136,7 @@ Public NotInheritable Class JsonHelper
     Public Shared Function ConvertDictionaryToJson(data As Dictionary(Of String, Object)) As String
         Dim jsonObj As New JObject()
         For Each kvp In data
-            jsonObj(kvp.Key) = If(kvp.Value Is Nothing, JValue.CreateNull(), JToken.FromObject(kvp.Value))
+            jsonObj(kvp.Key) = ToToken(kvp.Value)
         Next
         Return jsonObj.ToString(Formatting.Indented)
     End Function
@@ -139,7 +146,7 @@ Public NotInheritable Class JsonHelper
         For Each dataDict In dataList
             Dim jsonObj As New JObject()
             For Each kvp In dataDict
-                jsonObj(kvp.Key) = If(kvp.Value Is Nothing, JValue.CreateNull(), JToken.FromObject(kvp.Value))
+                jsonObj(kvp.Key) = ToToken(kvp.Value)
             Next
             jsonArray.Add(jsonObj)
         Next
@@ -211,7 +218,7 @@ Public NotInheritable Class JsonHelper
         ' passed in still wins over a metadata "message".
         If metadata IsNot Nothing Then
             For Each kvp In metadata
-                response(kvp.Key) = If(kvp.Value Is Nothing, JValue.CreateNull(), JToken.FromObject(kvp.Value))
+                response(kvp.Key) = ToToken(kvp.Value)
             Next
         End If
 
