@@ -90,36 +90,39 @@ Public Class ClaudeAndGuideTests
                          End Sub)
     End Sub
 
-    <Fact>
-    Public Sub GuideFilesShowInTheViewer()
-        UseRunFolder(True)
+    ''' <summary>
+    ''' Opens the guide viewer from the dialog, with or without the guide files, and returns what it
+    ''' shows first, the first button's caption, and what it shows once the second button is chosen.
+    ''' </summary>
+    Private Shared Function ShowGuides(withFiles As Boolean) As String()
+        UseRunFolder(withFiles)
         Using s As New CommandSession()
             s.Dialog.BeginInvoke(New Action(Sub() s.Find(Of Button)("btnShowMD").PerformClick()))
             Dim viewer = CommandSession.WaitForForm(Of frmShowMD)()
             Assert.NotNull(viewer)
-            Dim box = viewer.Controls.Find("RichTextBox1", True)(0)
-            Dim shown = Function() CStr(viewer.Invoke(New Func(Of String)(Function() box.Text)))
-            Assert.Contains("mcp__dracad__", shown())
-            Assert.Equal("CLAUDE.md", CStr(viewer.Invoke(New Func(Of String)(Function() viewer.Controls.Find("rdoShowClaude", True)(0).Text))))
-            viewer.Invoke(New Action(Sub() CType(viewer.Controls.Find("RadioButton1", True)(0), RadioButton).Checked = True))
-            Assert.Contains("/draw/3dobject", shown())
-            viewer.Invoke(New Action(Sub() CType(viewer.Controls.Find("btnClose", True)(0), Button).PerformClick()))
+            Dim find = Function(name As String) viewer.Controls.Find(name, True)(0)
+            Dim shown = Function() CStr(viewer.Invoke(New Func(Of String)(Function() find("RichTextBox1").Text)))
+            Dim first = shown()
+            Dim caption = CStr(viewer.Invoke(New Func(Of String)(Function() find("rdoShowClaude").Text)))
+            viewer.Invoke(New Action(Sub() CType(find("RadioButton1"), RadioButton).Checked = True))
+            Dim second = shown()
+            viewer.Invoke(New Action(Sub() CType(find("btnClose"), Button).PerformClick()))
+            Return {first, caption, second}
         End Using
+    End Function
+
+    <Fact>
+    Public Sub GuideFilesShowInTheViewer()
+        Dim shown = ShowGuides(True)
+        Assert.Contains("mcp__dracad__", shown(0))
+        Assert.Equal("CLAUDE.md", shown(1))
+        Assert.Contains("/draw/3dobject", shown(2))
     End Sub
 
     <Fact>
     Public Sub MissingGuideFilesShowWhyInTheViewer()
-        UseRunFolder(False)
-        Using s As New CommandSession()
-            s.Dialog.BeginInvoke(New Action(Sub() s.Find(Of Button)("btnShowMD").PerformClick()))
-            Dim viewer = CommandSession.WaitForForm(Of frmShowMD)()
-            Assert.NotNull(viewer)
-            Dim box = viewer.Controls.Find("RichTextBox1", True)(0)
-            Dim shown = Function() CStr(viewer.Invoke(New Func(Of String)(Function() box.Text)))
-            Assert.Contains("CLAUDE.md", shown())
-            viewer.Invoke(New Action(Sub() CType(viewer.Controls.Find("RadioButton1", True)(0), RadioButton).Checked = True))
-            Assert.Contains("DRACAD_SKILL.md", shown())
-            viewer.Invoke(New Action(Sub() CType(viewer.Controls.Find("btnClose", True)(0), Button).PerformClick()))
-        End Using
+        Dim shown = ShowGuides(False)
+        Assert.Contains("CLAUDE.md", shown(0))
+        Assert.Contains("DRACAD_SKILL.md", shown(2))
     End Sub
 End Class
