@@ -164,6 +164,17 @@ Public Class DraCadHttpServer
         Dim logMsg As String = $"[{DateTime.Now:HH:mm:ss}] {context.Request.HttpMethod} {path}"
 
         Try
+            ' A browser marks what a web page sends with Origin or Sec-Fetch-Site. This server
+            ' serves no page, so such a request comes from another site and may not draw, delete
+            ' or set the layer or colour. curl and the MCP tools send neither, and an address the
+            ' user types in the browser has Sec-Fetch-Site none.
+            Dim site = context.Request.Headers("Sec-Fetch-Site")
+            If context.Request.Headers("Origin") IsNot Nothing OrElse (site IsNot Nothing AndAlso site <> "none") Then
+                WriteLog(logMsg & " → 403 Forbidden")
+                SendResponse(response, 403, "Forbidden")
+                Return
+            End If
+
             ' Only the path is matched, case-insensitively; the query string is not part of
             ' AbsolutePath.
             Select Case path.ToLowerInvariant()

@@ -178,6 +178,16 @@ Public Class HttpServerTests
             Assert.Equal("3DLINE", got("results")(0)("type").ToString())
             Assert.Equal(7.0, CDbl(got("results")(0)("data")("start_point")("x")))
 
+            ' What a web page sends (it carries Origin or Sec-Fetch-Site) is refused and changes nothing.
+            Dim fromPage As New HttpRequestMessage(HttpMethod.Post, "delete/selectedobject") With {.Content = New StringContent("")}
+            fromPage.Headers.Add("Origin", "http://example.com")
+            Assert.Equal(HttpStatusCode.Forbidden, Http.SendAsync(fromPage).Result.StatusCode)
+            Dim link As New HttpRequestMessage(HttpMethod.Get, "set/layer?layer=3")
+            link.Headers.Add("Sec-Fetch-Site", "cross-site")
+            Assert.Equal(HttpStatusCode.Forbidden, Http.SendAsync(link).Result.StatusCode)
+            Assert.Equal(2, Live(s).Count)
+            Assert.Equal(2, s.Host.CLayer)
+
             Dim del = Post("delete/selectedobject", "")
             Assert.Equal(HttpStatusCode.OK, del.StatusCode)
             Assert.Equal(1, Live(s).Count)
