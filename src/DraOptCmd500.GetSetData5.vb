@@ -55,10 +55,9 @@ Partial Public Class DraOptCmd500
 		End If
 		
 		' クラスモジュールへ
-		DraOptModule.MpzCurrent.Initialize()
-		' Initialize has run in both modes by now. In set mode, any field the chosen case does not
-		' assign keeps the value Initialize gave it, not one left from an earlier record. The
-		' header fields below are moved for every dataId, including the end and empty codes and
+		' Only in set mode: Initialize clears layerbit, which types 23 and 24 read in get mode.
+		If Getset_Renamed Then DraOptModule.MpzCurrent.Initialize()
+		' The header fields below are moved for every dataId, including the end and empty codes and
 		' any code with no case.
 		If Getset_Renamed Then
 			DraOptModule.MpzCurrent.Id = dataId

@@ -79,4 +79,21 @@ Public Class CommandTests
             Assert.Contains("current layer 5", s.Output.ToString())
         End Using
     End Sub
+
+    <Fact>
+    Public Sub PartRecordReachesTheHostWithItsLayerBits()
+        Using s As New CommandSession()
+            s.Ui(Sub()
+                     DraOptModule.gMpz_Initialize()
+                     DraOptModule.MpzCurrent.Id = 23
+                     DraOptModule.MpzCurrent.layerbit(0) = 7
+                     DraOptModule.MpzCurrent.layerbit(11) = 9
+                     s.Ctl.VBAddData()
+                 End Sub)
+            Dim r = s.Host.Records.Last()
+            Assert.Equal(23, r.Id)
+            Assert.Equal(7, r.L(4))
+            Assert.Equal(9, r.L(15))
+        End Using
+    End Sub
 End Class
