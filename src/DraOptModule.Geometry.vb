@@ -376,7 +376,7 @@ Partial Module DraOptModule
         End If
     End Sub
 
-    Public Sub DoubleToString(ByVal a As Double, ByVal s As String, ByVal nPoint As Integer)
+    Public Sub DoubleToString(ByVal a As Double, ByRef s As String, ByVal nPoint As Integer)
         Dim sb As New System.Text.StringBuilder
         If IntPtr.Size = 4 Then
             DoubleToString32(a, sb, nPoint)
