@@ -177,9 +177,9 @@ Partial Friend Module DraOptModule
                                 ByVal angle As Double, ByVal q1 As Double, ByVal q2 As Double, ByVal takasa As Double, ByVal atumi As Double,
                                 ByRef xmin As Double, ByRef ymin As Double, ByRef zmin As Double, ByRef xmax As Double, ByRef ymax As Double, ByRef zmax As Double)
            If (IntPtr.Size = 4) Then
-               GetMinmaxEllipse32(x0, y0, rx, ry, angle, takasa, atumi, xmin, ymin, zmin, xmax, ymax, zmax)
+               GetMinmaxEArc32(x0, y0, rx, ry, angle, q1, q2, takasa, atumi, xmin, ymin, zmin, xmax, ymax, zmax)
            Else
-               GetMinmaxEllipse64(x0, y0, rx, ry, angle, takasa, atumi, xmin, ymin, zmin, xmax, ymax, zmax)
+               GetMinmaxEArc64(x0, y0, rx, ry, angle, q1, q2, takasa, atumi, xmin, ymin, zmin, xmax, ymax, zmax)
            End If
        End Sub
 
